@@ -1,12 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This is the Windows virtual key code for Num Lock (0x90).
-    ''' </summary>
-    Public Const VK_NUM = 144
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long)
-
     Private Sub tmrSliderKeyDown_Tick(ByVal sender As System.Object, _
                     ByVal e As System.EventArgs) Handles tmrSliderKeyDown.Tick
         Call Clear_Slider_Key_Preview()

@@ -6,14 +6,6 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' With dwFlags 0 the call presses the key, and with 2 (KEYEVENTF_KEYUP) it releases it, so
-    ''' each press needs a matching release.
-    ''' </summary>
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte,
-        ByVal bScan As Byte, ByVal dwFlags As Long,
-        ByVal dwExtraInfo As Long)
-
-    ''' <summary>
     ''' Runs on each startup timer tick until the pad's reply is parsed or the fifth tick passes
     ''' with none. The counters and message are reset first because each tick parses a fresh reply.
     ''' </summary>
