@@ -217,7 +217,7 @@ Partial Public Class frmMain
                 Dim d As String
                 Dim strData As String
 
-                strarr = txtKeyBoardHID.Text.Split(Chr(13))
+                strarr = txtKeyBoardHID.Text.Split(Chr(13), Chr(10))
                 For Each d In strarr
 
                     If d.Length > 1 Then
@@ -337,11 +337,11 @@ Partial Public Class frmMain
                 Dim d As String
                 Dim strData As String
 
-                ' The reply holds one field per carriage return. Pieces of 0 or 1 characters, such
-                ' as the empty piece after a trailing CR, are skipped and do not advance
+                ' The reply holds one field per line, ended by CR, LF or both. Pieces of 0 or 1
+                ' characters, such as the empty piece after a line end, are skipped and do not advance
                 ' intCounter. The longer pieces are numbered in order: 1 model, 2 firmware, 3
                 ' mode, 4 segments, 5 wait, 6 terminator. Any later pieces are ignored.
-                strarr = txtKeyBoardHID.Text.Split(Chr(13))
+                strarr = txtKeyBoardHID.Text.Split(Chr(13), Chr(10))
 
                 For Each d In strarr
                     If d.Length > 1 Then

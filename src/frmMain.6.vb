@@ -58,7 +58,7 @@ Partial Public Class frmMain
                 tmrStartup.Enabled = False
                 Windows.Forms.Application.DoEvents()
 
-                strarr = txtKeyBoardHID.Text.Split(Chr(13))
+                strarr = txtKeyBoardHID.Text.Split(Chr(13), Chr(10))
                 For Each Extracted As String In strarr
                     If Extracted.Length > 1 Then
                         intCounter = intCounter + 1
@@ -188,7 +188,7 @@ Partial Public Class frmMain
                 Windows.Forms.Application.DoEvents()
 
                 ' Same positional parsing as in the debugging branch.
-                strarr = txtKeyBoardHID.Text.Split(Chr(13))
+                strarr = txtKeyBoardHID.Text.Split(Chr(13), Chr(10))
                 For Each Extracted As String In strarr
                     If Extracted.Length > 1 Then
                         intCounter = intCounter + 1
