@@ -302,7 +302,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub KeyboardHIDPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeyboardHIDPreviewToolStripMenuItem.Click
-
+        booKeyboardHIDPreview = KeyboardHIDPreviewToolStripMenuItem.Checked
     End Sub
 
 End Class

@@ -17,7 +17,7 @@ fi
 export MONO_IOMAP=all PATH="$bin/HID Bootloader:$PATH"
 cd "$bin"
 status=0
-mono xunit.console.exe DorviRia.Tests.dll -noshadow -parallel none | tee test-output.txt || status=$?
+mono xunit.console.exe DorviRia.Tests.exe -noshadow -parallel none | tee test-output.txt || status=$?
 summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' test-output.txt | tail -1)
 if [ -n "$summary" ]; then
   set -- $(echo "$summary" | tr -dc '0-9 ')

@@ -13,7 +13,7 @@ Imports System.Threading
 Module Pad
 
     Const Model As String = "URP-SIM"
-    Const FirmwareRevision As Integer = 1
+    Const FirmwareRevision As Integer = 12     ' two digits at least: frmMain skips one-character lines
 
     ' Where the settings lie in flash: the low hex digit of each byte is one decimal digit.
     Const WaitAddress As Integer = &H34B7       ' 4 digits, ms
