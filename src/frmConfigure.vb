@@ -247,13 +247,11 @@ Public Class frmConfigure
     ''' </summary>
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         'Unload the animated gui
-        DestroyHandle()
         Me.Close()
     End Sub
 
     Private Sub cmdDone_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDone.Click
         'Unload the animated gui
-        DestroyHandle()
         Me.Close()
     End Sub
 

@@ -110,7 +110,7 @@ Friend Class DialogWatcher
     Private Sub clock_Tick(sender As Object, e As EventArgs) Handles clock.Tick
         For Each open As Form In OpenForms()
             If open.GetType() Is MessageBoxType Then
-                Messages.Add(open.Text & ": " & CStr(MessageText.GetValue(open)))
+                If seen.Add(open) Then Messages.Add(open.Text & ": " & CStr(MessageText.GetValue(open)))
                 open.Close()
             ElseIf open.Modal AndAlso onDialog IsNot Nothing AndAlso seen.Add(open) Then
                 Dim dialog As Form = open
