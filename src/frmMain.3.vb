@@ -16,6 +16,9 @@ Partial Public Class frmMain
         ' Focus moves on every key, before the preview flag is checked. Mode 2 reads the slider
         ' position from txtKeyBoardHID.Text, so the characters of a reading must land in that box.
         txtKeyBoardHID.Focus() 'when a key is pressed, focus is redirected to the hidden txtHID textbox. This ensures we always listen to to key presses
+        ' The key's character goes in at the caret, which Mono can leave at the start after a message
+        ' box. Mode 2 reads the last four characters, so the caret is put at the end.
+        txtKeyBoardHID.SelectionStart = txtKeyBoardHID.TextLength
         ' With the preview flag off, this handler only moves focus and marks the key handled.
         If booKeyboardHIDPreview = True Then    'If the KEYBOARD HID PREVIEW window is being used
             'The following block of code responds to when <CTRL><SHIFT><ALT><D> is pressed. These triggers actions which make debugging the application easier

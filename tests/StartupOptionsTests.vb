@@ -98,6 +98,10 @@ Public Class StartupOptionsTests
                                         "Wait in mS before returning slider position in Mode 2: 1200" & vbCrLf &
                                         "Terminating character returned in Mode 2: 51" & vbCrLf, dialogs.Messages.Single())
                        End Using
+                       ' Now in mode 2, the pad sends four digits and ";" once its slider has stood 1200 ms.
+                       pad.Send("slide 700")
+                       Assert.True(PumpUntil(Function() main.sliSlider.Value = 700, 4000), "slider at " & main.lblSliderValue.Text)
+                       Assert.Equal("0700", main.lblSliderValue.Text)
                    End Sub)
     End Sub
 
