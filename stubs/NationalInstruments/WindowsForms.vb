@@ -24,15 +24,11 @@ Namespace NationalInstruments.UI.WindowsForms
         End Sub
     End Class
 
-    ''' <summary>A round lamp, lit in OnColor while Value is True, else shown in OffColor.</summary>
-    Public Class Led
+    ''' <summary>Led and Switch: a Boolean Value, drawn anew when set.</summary>
+    Public MustInherit Class BooleanIndicator
         Inherits IndicatorControl
 
         Private _value As Boolean
-
-        Public Property LedStyle As LedStyle
-        Public Property OnColor As Color = Color.Lime
-        Public Property OffColor As Color = Color.DarkGreen
 
         Public Property Value As Boolean
             Get
@@ -43,11 +39,20 @@ Namespace NationalInstruments.UI.WindowsForms
                 Invalidate()
             End Set
         End Property
+    End Class
+
+    ''' <summary>A round lamp, lit in OnColor while Value is True, else shown in OffColor.</summary>
+    Public Class Led
+        Inherits BooleanIndicator
+
+        Public Property LedStyle As LedStyle
+        Public Property OnColor As Color = Color.Lime
+        Public Property OffColor As Color = Color.DarkGreen
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
             Dim size As Integer = Math.Min(Width, Height) - 4
-            Using brush As New SolidBrush(If(_value, OnColor, OffColor))
+            Using brush As New SolidBrush(If(Value, OnColor, OffColor))
                 e.Graphics.FillEllipse(brush, 2, 2, size, size)
             End Using
             e.Graphics.DrawEllipse(Pens.DimGray, 2, 2, size, size)
@@ -56,31 +61,19 @@ Namespace NationalInstruments.UI.WindowsForms
 
     ''' <summary>A push button with its Caption, lit while Value is True.</summary>
     Public Class Switch
-        Inherits IndicatorControl
-
-        Private _value As Boolean
+        Inherits BooleanIndicator
 
         Public Property Caption As String = ""
         Public Property SwitchStyle As SwitchStyle
         Public Property InteractionMode As BooleanInteractionMode
 
-        Public Property Value As Boolean
-            Get
-                Return _value
-            End Get
-            Set(value As Boolean)
-                _value = value
-                Invalidate()
-            End Set
-        End Property
-
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim captionHeight As Integer = Font.Height + 4
             Dim face As New Rectangle(4, 4, Width - 9, Height - captionHeight - 9)
-            Using brush As New SolidBrush(If(_value, Color.Lime, Color.Silver))
+            Using brush As New SolidBrush(If(Value, Color.Lime, Color.Silver))
                 e.Graphics.FillRectangle(brush, face)
             End Using
-            ControlPaint.DrawBorder3D(e.Graphics, face, If(_value, Border3DStyle.Sunken, Border3DStyle.Raised))
+            ControlPaint.DrawBorder3D(e.Graphics, face, If(Value, Border3DStyle.Sunken, Border3DStyle.Raised))
             TextRenderer.DrawText(e.Graphics, Caption, Font, New Rectangle(0, Height - captionHeight, Width, captionHeight),
                                   ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
         End Sub
