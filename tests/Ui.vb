@@ -45,12 +45,9 @@ Friend Module Ui
         Return main
     End Function
 
+    ''' <summary>A copy, as closing a form changes Application.OpenForms.</summary>
     Function OpenForms() As Form()
-        Dim forms As New List(Of Form)
-        For Each open As Form In Application.OpenForms
-            forms.Add(open)
-        Next
-        Return forms.ToArray()
+        Return Application.OpenForms.Cast(Of Form)().ToArray()
     End Function
 
     ''' <summary>Raises an event through the control's own protected On... method.</summary>
