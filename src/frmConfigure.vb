@@ -486,10 +486,12 @@ Public Class frmConfigure
 
         ' frmMain is updated once the bootloader has started; the pads themselves are not read
         ' back.
+        intWait = intSliderWindow
         Select Case intOpMode
             Case 1
                 intMode = 1
                 intSegs = intSegDivisor
+                intTRMC = Val(strTermCharHex)
                 frmMain.sliSlider.Range = New NationalInstruments.UI.Range(0, intSegDivisor - 1)
                 ' All three LEDs are cleared first, so exactly one ends up lit.
                 frmMain.ledMode1Active.Value = False          'Make program show that the response pads default to mode 1
@@ -506,6 +508,7 @@ Public Class frmConfigure
                 ' Val reads "40" as decimal 40, the form the Select Case in frmConfigure_Load
                 ' matches.
                 intTRMC = Val(strTermCharHex)
+                intSegs = intSegDivisor
                 frmMain.ledMode1Active.Value = False          'Make program show that the response pads default to mode 1
                 frmMain.ledMode2Active.Value = False          '   by painting mode 1 led green in the main unit
                 frmMain.ledMode3Active.Value = False
@@ -523,6 +526,7 @@ Public Class frmConfigure
             Case 3
                 intMode = 3
                 intSegs = intSegDivisor
+                intTRMC = Val(strTermCharHex)
                 frmMain.sliSlider.Range = New NationalInstruments.UI.Range(0, intSegDivisor - 1)
                 frmMain.ledMode1Active.Value = False          'Make program show that the response pads default to mode 1
                 frmMain.ledMode2Active.Value = False          '   by painting mode 1 led green in the main unit
@@ -596,6 +600,9 @@ Public Class frmConfigure
         Select Case intOpMode
             Case 1
                 intMode = 1
+                intSegs = intSegDivisor
+                intWait = intSliderWindow
+                intTRMC = Val(strTermCharHex)
                 frmMain.sliSlider.Range = New NationalInstruments.UI.Range(0, intSegDivisor - 1)
                 frmMain.ledMode1Active.Value = False          'Make program show that the response pads default to mode 1
                 frmMain.ledMode2Active.Value = False          '   by painting mode 1 led green in the main unit

@@ -90,6 +90,7 @@ Public Class StartupOptionsTests
                        Assert.True(main.ledMode2Active.Value)
                        Assert.False(main.ledMode1Active.Value)
                        Assert.Equal(1023, main.sliSlider.Range.Maximum)
+                       Assert.Equal({16, 1200, 51}, {Module1.intSegs, Module1.intWait, Module1.intTRMC})
 
                        Using dialogs As New DialogWatcher()
                            main.AboutHardwareToolStripMenuItem.PerformClick()
@@ -126,6 +127,7 @@ Public Class StartupOptionsTests
                        Assert.True(main.ledMode1Active.Value)
                        Assert.False(main.ledMode2Active.Value)
                        Assert.Equal(31, main.sliSlider.Range.Maximum)
+                       Assert.Equal({32, 500, 40}, {Module1.intSegs, Module1.intWait, Module1.intTRMC})
                    End Sub)
     End Sub
 
