@@ -552,10 +552,10 @@ Partial Public Class frmMain
                         strKeyBoardHID = txtKeyBoardHID.Text
                         ' Mid counts from 1, so starting at Length - 3 and taking 4 characters
                         ' gives the last four characters of the text. For example, "AB0123" has
-                        ' length 6, so Mid starts at 3 and returns "0123". The text must hold at
-                        ' least four characters: with three or fewer the start drops to 0 or
-                        ' below, and Mid raises an exception instead of returning.
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        ' length 6, so Mid starts at 3 and returns "0123". With three characters or
+                        ' fewer the start is held at 1, since Mid throws on a start below 1, and
+                        ' the whole text is read; an empty box reads "" and the slider gets 0.
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         ' The label keeps the four characters exactly as read, leading zeros
                         ' included, while the slider gets the number Val parses from them. For
                         ' "0123" the label shows "0123" and the slider gets 123. Val stops at the
@@ -674,7 +674,7 @@ Partial Public Class frmMain
                     Case Keys.Space And intTRMC = 44
                         Button27.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     Case Keys.OemOpenBrackets
@@ -688,21 +688,21 @@ Partial Public Class frmMain
                     Case Keys.OemMinus And intTRMC = 45
                         Button50.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     ' Plus only matches when intTRMC is 46.
                     Case Keys.Oemplus And intTRMC = 46
                         Button51.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     ' Semicolon only matches when intTRMC is 51.
                     Case Keys.OemSemicolon And intTRMC = 51
                         Button53.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     Case Keys.Oemtilde
@@ -711,28 +711,28 @@ Partial Public Class frmMain
                     Case Keys.OemQuotes And intTRMC = 50
                         Button55.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     ' Comma only matches when intTRMC is 54.
                     Case Keys.Oemcomma And intTRMC = 54
                         Button56.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     ' Period only matches when intTRMC is 55.
                     Case Keys.OemPeriod And intTRMC = 55
                         Button57.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     ' Question-mark key only matches when intTRMC is 56.
                     Case Keys.OemQuestion And intTRMC = 56
                         Button58.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                     Case Keys.ShiftKey
@@ -785,7 +785,7 @@ Partial Public Class frmMain
                         e.SuppressKeyPress = True           'turn off the default KeyBoardHID behaviour, which is move the cursor focus to the next button
                         Button81.BackColor = Color.Lime 'Highlight the key in the on-screen keyboard 
                         strKeyBoardHID = txtKeyBoardHID.Text
-                        strLastMode2SliderPosition = Mid(strKeyBoardHID, strKeyBoardHID.Length - 3, 4)
+                        strLastMode2SliderPosition = Mid(strKeyBoardHID, Math.Max(strKeyBoardHID.Length - 3, 1), 4)
                         lblSliderValue.Text = strLastMode2SliderPosition
                         sliSlider.Value = Val(strLastMode2SliderPosition)
                         ' Handled is also set for every key at the end of the handler.

@@ -50,6 +50,10 @@ Public Class KeyboardTests
                        Assert.Equal("0512", main.lblSliderValue.Text)
                        Assert.Equal(512, main.sliSlider.Value)
                        Assert.Equal(Color.Lime, main.Button104.BackColor)
+                       main.txtKeyBoardHID.Text = ""
+                       KeyDown(main, Keys.Enter)
+                       Assert.Equal("", main.lblSliderValue.Text)
+                       Assert.Equal(0, main.sliSlider.Value)
                    End Sub)
     End Sub
 
