@@ -237,7 +237,7 @@ Partial Public Class frmMain
     ''' to whatever window has focus, not to this form. For a chord such as Ctrl+Shift+F6, press
     ''' VK_CONTROL and VK_SHIFT before the main key and release them after it.
     ''' </summary>
-    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Long, ByVal dwExtraInfo As Long) 'Import The Keybd_event API
+    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As IntPtr) 'Import The Keybd_event API
 
     ''' <summary>
     ''' InitializeComponent must run before anything else touches a control. Until it runs, every

@@ -4,13 +4,14 @@
  * or releases (dwFlags 0x2) the key on the X display named by DISPLAY, through XTest.
  * The program sends Num Lock (0x90) and Scroll Lock (0x91); other codes are ignored.
  */
+#include <stdint.h>
 #include <X11/Xlib.h>
 #include <X11/keysym.h>
 #include <X11/extensions/XTest.h>
 
 #define KEYEVENTF_KEYUP 0x2
 
-void keybd_event(unsigned char bVk, unsigned char bScan, long dwFlags, long dwExtraInfo)
+void keybd_event(unsigned char bVk, unsigned char bScan, unsigned int dwFlags, uintptr_t dwExtraInfo)
 {
     static Display *display;
     KeySym keysym;
