@@ -47,11 +47,11 @@ Partial Public Class frmMain
             Application.DoEvents()
             txtKeyBoardHID.Focus()
             Application.DoEvents()
-            ' Flag 0 is key down and flag 2 is key up. The 100 ms wait between them makes one full
+            ' Flag 0 is key down and KEYEVENTF_KEYUP is key up. The 100 ms wait between them makes one full
             ' press and release.
             keybd_event(VK_SCROLL, 0, 0, 0)
             Module1.Wait(100)
-            keybd_event(VK_SCROLL, 0, 2, 0)
+            keybd_event(VK_SCROLL, 0, KEYEVENTF_KEYUP, 0)
             ' All three are switched back on unconditionally, whatever they were before the call.
             KeyPreview = True
             Application.DoEvents()

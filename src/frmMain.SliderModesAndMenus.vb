@@ -167,7 +167,7 @@ Partial Public Class frmMain
 
         ShowWaitCursor()
         ' With a debugger attached, Num Lock is sent through SendKeys.SendWait. Otherwise
-        ' keybd_event sends a key down (flag 0) and, after the wait, a key up (flag 2). Both paths
+        ' keybd_event sends a key down (flag 0) and, after the wait, a key up (KEYEVENTF_KEYUP). Both paths
         ' parse the reply the same way.
         If System.Diagnostics.Debugger.IsAttached Then
 
@@ -316,7 +316,7 @@ Partial Public Class frmMain
             Call Wait(600)
 
             'setup for release of the NumLock key
-            keybd_event(VK_NUM, 0, &H2, 0)
+            keybd_event(VK_NUM, 0, KEYEVENTF_KEYUP, 0)
 
             'restore preview
             Me.KeyPreview = True

@@ -174,7 +174,7 @@ Partial Public Class frmMain
             ' reply arrive in the text box.
             keybd_event(VK_NUM, 0, 0, 0)                       'PRESS the NumLock key
             Wait(600)                                       'give 600 MS for a possible NumLock keyboard click
-            keybd_event(VK_NUM, 0, 2, 0)            'RELEASE the NumLock key
+            keybd_event(VK_NUM, 0, KEYEVENTF_KEYUP, 0)            'RELEASE the NumLock key
 
             Me.KeyPreview = True                               'Turn keydown ON.
             Windows.Forms.Application.DoEvents()
@@ -275,7 +275,7 @@ Partial Public Class frmMain
                 Windows.Forms.Application.DoEvents()
                 keybd_event(VK_SCROLL, 0, 0, 0)                 'PRESS the ScrollLock key
                 Wait(100)                                   'give 100 MS for a possible scroll keyboard click
-                keybd_event(VK_SCROLL, 0, 2, 0)        'RELEASE the ScrollLock key
+                keybd_event(VK_SCROLL, 0, KEYEVENTF_KEYUP, 0)        'RELEASE the ScrollLock key
                 Me.KeyPreview = True                           'Turn keydown ON.
                 Windows.Forms.Application.DoEvents()
                 booKeyboardHIDPreview = True                'Turn Hardware I/O ON.
