@@ -108,9 +108,8 @@ Public Class frmConfigure
         cSum += Val("&H" & Mid(strBLOCK, 27, 2))
         ' Example: bytes summing to &H3A4 give (&H100 - &H3A4) And &HFF = &H5C. &H3A4 + &H5C =
         ' &H400, whose low byte is 0, as the record format requires.
-        strTEMP = Hex(cSum)
         'Take 2's complement and get back the LSByte
-        cSum = (Val("&H100") - Val("&H" & strTEMP)) And &HFF
+        cSum = (&H100 - cSum) And &HFF
         'Convert to "HEX" string and pad with 0 if necessary
         strTEMP = Hex(cSum)
         ' Hex drops leading zeros, so a value below &H10 needs this pad to keep the record length
@@ -167,9 +166,8 @@ Public Class frmConfigure
         cSum += Val("&H" & Mid(strBLOCK, 33, 2))
         cSum += Val("&H" & Mid(strBLOCK, 35, 2))
         cSum += Val("&H" & Mid(strBLOCK, 37, 2))
-        strTEMP = Hex(cSum)
         'Take 2's complement and get back the LSByte
-        cSum = (Val("&H100") - Val("&H" & strTEMP)) And &HFF
+        cSum = (&H100 - cSum) And &HFF
         'Convert to "HEX" string and pad with 0 if necessary
         strTEMP = Hex(cSum)
         If strTEMP.Length = 1 Then strTEMP = "0" & strTEMP
@@ -223,9 +221,8 @@ Public Class frmConfigure
         cSum += Val("&H" & Mid(strBLOCK, 35, 2))
         cSum += Val("&H" & Mid(strBLOCK, 37, 2))
         cSum += Val("&H" & Mid(strBLOCK, 39, 2))
-        strTEMP = Hex(cSum)
         'Take 2's complement and get back the LSByte
-        cSum = (Val("&H100") - Val("&H" & strTEMP)) And &HFF
+        cSum = (&H100 - cSum) And &HFF
         'Convert to "HEX" string and pad with 0 if necessary
         strTEMP = Hex(cSum)
         If strTEMP.Length = 1 Then strTEMP = "0" & strTEMP
