@@ -13,74 +13,74 @@ Partial Public Class frmMain
             ' lights nothing.
             Select Case intLastSliderKeyCode
                 Case 81
-                    Button106.BackColor = Color.lime
+                    Button106.BackColor = Color.Lime
                 Case 87
-                    Button2.BackColor = Color.lime
+                    Button2.BackColor = Color.Lime
                 Case 69
-                    Button3.BackColor = Color.lime
+                    Button3.BackColor = Color.Lime
                 Case 82
-                    Button4.BackColor = Color.lime
+                    Button4.BackColor = Color.Lime
                 Case 84
-                    Button5.BackColor = Color.lime
+                    Button5.BackColor = Color.Lime
                 Case 89
-                    Button6.BackColor = Color.lime
+                    Button6.BackColor = Color.Lime
                 Case 85
-                    Button7.BackColor = Color.lime
+                    Button7.BackColor = Color.Lime
                 Case 73
-                    Button8.BackColor = Color.lime
+                    Button8.BackColor = Color.Lime
                 Case 79
-                    Button9.BackColor = Color.lime
+                    Button9.BackColor = Color.Lime
                 Case 80
-                    Button10.BackColor = Color.lime
+                    Button10.BackColor = Color.Lime
 
                 Case 65
-                    Button11.BackColor = Color.lime
+                    Button11.BackColor = Color.Lime
                 Case 83
-                    Button12.BackColor = Color.lime
+                    Button12.BackColor = Color.Lime
                 Case 68
-                    Button13.BackColor = Color.lime
+                    Button13.BackColor = Color.Lime
                 Case 70
-                    Button14.BackColor = Color.lime
+                    Button14.BackColor = Color.Lime
                 Case 71
-                    Button15.BackColor = Color.lime
+                    Button15.BackColor = Color.Lime
                 Case 72
-                    Button16.BackColor = Color.lime
+                    Button16.BackColor = Color.Lime
                 Case 74
-                    Button17.BackColor = Color.lime
+                    Button17.BackColor = Color.Lime
                 Case 75
-                    Button18.BackColor = Color.lime
+                    Button18.BackColor = Color.Lime
                 Case 76
-                    Button19.BackColor = Color.lime
+                    Button19.BackColor = Color.Lime
 
                 Case 90
-                    Button20.BackColor = Color.lime
+                    Button20.BackColor = Color.Lime
                 Case 88
-                    Button21.BackColor = Color.lime
+                    Button21.BackColor = Color.Lime
                 Case 67
-                    Button22.BackColor = Color.lime
+                    Button22.BackColor = Color.Lime
                 Case 86
-                    Button23.BackColor = Color.lime
+                    Button23.BackColor = Color.Lime
                 Case 66
-                    Button24.BackColor = Color.lime
+                    Button24.BackColor = Color.Lime
                 Case 78
-                    Button25.BackColor = Color.lime
+                    Button25.BackColor = Color.Lime
                 Case 77
-                    Button26.BackColor = Color.lime
+                    Button26.BackColor = Color.Lime
 
                 Case 219
-                    Button48.BackColor = Color.lime
+                    Button48.BackColor = Color.Lime
                 Case 221
-                    Button49.BackColor = Color.lime
+                    Button49.BackColor = Color.Lime
                 Case 191
-                    Button58.BackColor = Color.lime
+                    Button58.BackColor = Color.Lime
                 Case 186
-                    Button53.BackColor = Color.lime
+                    Button53.BackColor = Color.Lime
                 Case 192
-                    Button54.BackColor = Color.lime
+                    Button54.BackColor = Color.Lime
                 Case 188
-                    Button56.BackColor = Color.lime
+                    Button56.BackColor = Color.Lime
                 Case 190
-                    Button57.BackColor = Color.lime
+                    Button57.BackColor = Color.Lime
 
             End Select
         End If
@@ -280,7 +280,7 @@ Partial Public Class frmMain
 
                 ShowCursor()
 
-                MessageBox.Show("" & strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             Else
                 ShowCursor()
@@ -417,7 +417,7 @@ Partial Public Class frmMain
 
                 ShowCursor()
 
-                MessageBox.Show("" & strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             Else
                 ShowCursor()

@@ -65,13 +65,13 @@ Partial Public Class frmMain
 
                         If intCounter = 1 Then
                             strModelRev = Extracted
-                            strMessage = "Model: " & strModelRev & Chr(13) & Chr(10)
+                            strMessage = "Model: " & strModelRev & vbCrLf
                         End If
 
                         If intCounter = 2 Then
                             ' The firmware line is converted to Integer, so it must be numeric.
                             intFirmwareRev = Extracted
-                            strMessage = strMessage & "Firmware rev: " & intFirmwareRev & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Firmware rev: " & intFirmwareRev & vbCrLf
                         End If
 
                         If intCounter = 3 Then
@@ -81,25 +81,25 @@ Partial Public Class frmMain
                             ' line starts with digits.
                             intStopCharPos = InStr(Extracted, "=")
                             intMode = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Mode: " & intMode & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Mode: " & intMode & vbCrLf
                         End If
 
                         If intCounter = 4 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intSegs = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Segments slider divided into: " & intSegs & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Segments slider divided into: " & intSegs & vbCrLf
                         End If
 
                         If intCounter = 5 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intWait = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Wait in mS before returning slider position in Mode 2: " & intWait & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Wait in mS before returning slider position in Mode 2: " & intWait & vbCrLf
                         End If
 
                         If intCounter = 6 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intTRMC = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Terminating character returned in Mode 2: " & intTRMC & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Terminating character returned in Mode 2: " & intTRMC & vbCrLf
                         End If
 
                     End If
@@ -136,7 +136,7 @@ Partial Public Class frmMain
                 End Select
 
                 ShowCursor()
-                MessageBox.Show("" & strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 txtKeyBoardHID.Focus()
                 ' In this branch ScrollLock is sent with key handling left on.
@@ -195,36 +195,36 @@ Partial Public Class frmMain
 
                         If intCounter = 1 Then
                             strModelRev = Extracted
-                            strMessage = "Model: " & strModelRev & Chr(13) & Chr(10)
+                            strMessage = "Model: " & strModelRev & vbCrLf
                         End If
 
                         If intCounter = 2 Then
                             intFirmwareRev = Extracted
-                            strMessage = strMessage & "Firmware rev: " & intFirmwareRev & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Firmware rev: " & intFirmwareRev & vbCrLf
                         End If
 
                         If intCounter = 3 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intMode = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Mode: " & intMode & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Mode: " & intMode & vbCrLf
                         End If
 
                         If intCounter = 4 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intSegs = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Segments slider divided into: " & intSegs & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Segments slider divided into: " & intSegs & vbCrLf
                         End If
 
                         If intCounter = 5 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intWait = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Wait in mS before returning slider position in Mode 2: " & intWait & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Wait in mS before returning slider position in Mode 2: " & intWait & vbCrLf
                         End If
 
                         If intCounter = 6 Then
                             intStopCharPos = InStr(Extracted, "=")
                             intTRMC = Val(Mid(Extracted, intStopCharPos + 1, Len(Extracted) - intStopCharPos))
-                            strMessage = strMessage & "Terminating character returned in Mode 2: " & intTRMC & Chr(13) & Chr(10)
+                            strMessage = strMessage & "Terminating character returned in Mode 2: " & intTRMC & vbCrLf
                         End If
 
                     End If
@@ -258,7 +258,7 @@ Partial Public Class frmMain
                 End Select
 
                 ShowCursor()
-                MessageBox.Show("" & strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(strMessage, "About Hardware", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 ' Key handling is turned off around the ScrollLock press and back on afterwards,
                 ' so the form does not preview that keystroke.
