@@ -42,7 +42,7 @@ Partial Class frmConfigure
         Me.numSliderWindowDelay = New System.Windows.Forms.NumericUpDown()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.cmdRestroreToDefaults = New System.Windows.Forms.Button()
+        Me.cmdRestoreToDefaults = New System.Windows.Forms.Button()
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.cboTermChar = New System.Windows.Forms.ComboBox()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -253,14 +253,14 @@ Partial Class frmConfigure
         Me.Label2.Text = "In modes 2 && 3 how long in milliseconds (mS) should the slider be stationary bef" & _
     "ore the current position is reported? Delays can range between 100 and 2000 mS."
         '
-        'cmdRestroreToDefaults
+        'cmdRestoreToDefaults
         '
-        Me.cmdRestroreToDefaults.Location = New System.Drawing.Point(12, 466)
-        Me.cmdRestroreToDefaults.Name = "cmdRestroreToDefaults"
-        Me.cmdRestroreToDefaults.Size = New System.Drawing.Size(156, 23)
-        Me.cmdRestroreToDefaults.TabIndex = 7
-        Me.cmdRestroreToDefaults.Text = "Restore To Defaults"
-        Me.cmdRestroreToDefaults.UseVisualStyleBackColor = True
+        Me.cmdRestoreToDefaults.Location = New System.Drawing.Point(12, 466)
+        Me.cmdRestoreToDefaults.Name = "cmdRestoreToDefaults"
+        Me.cmdRestoreToDefaults.Size = New System.Drawing.Size(156, 23)
+        Me.cmdRestoreToDefaults.TabIndex = 7
+        Me.cmdRestoreToDefaults.Text = "Restore To Defaults"
+        Me.cmdRestoreToDefaults.UseVisualStyleBackColor = True
         '
         'GroupBox4
         '
@@ -401,7 +401,7 @@ Partial Class frmConfigure
         Me.Controls.Add(Me.lblChecksum)
         Me.Controls.Add(Me.txtChecksum)
         Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.cmdRestroreToDefaults)
+        Me.Controls.Add(Me.cmdRestoreToDefaults)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.cmdApply)
@@ -442,7 +442,7 @@ Partial Class frmConfigure
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents cmdRestroreToDefaults As System.Windows.Forms.Button
+    Friend WithEvents cmdRestoreToDefaults As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -562,7 +562,7 @@ Public Class frmConfigure
     ''' Flashes default.hex unmodified; the values set here only bring the form in line with it and
     ''' are not written into any file.
     ''' </summary>
-    Private Sub cmdRestroreToDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestroreToDefaults.Click
+    Private Sub cmdRestoreToDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestoreToDefaults.Click
 
         'Set gui options and vars to defualt values
         radOpMode1.Checked = True

@@ -24,7 +24,7 @@ Partial Public Class frmMain
     ''' Sends a Scroll Lock press and release to the focused key box. This is the keyboard signal
     ''' used to report the slider position.
     ''' </summary>
-    Public Sub Show_Slider_Positon()
+    Public Sub Show_Slider_Position()
         ' Under the debugger, SendKeys is used instead, and key preview, the preview flag and the
         ' key-down timer are left as they are.
         If System.Diagnostics.Debugger.IsAttached Then
@@ -60,7 +60,7 @@ Partial Public Class frmMain
             tmrSliderKeyDown.Enabled = True
             Application.DoEvents()
         End If
-    End Sub 'Show_Slider_Positon
+    End Sub 'Show_Slider_Position
 
     ''' <summary>
     ''' Undoes ShowWaitCursor. Call this on every path that followed ShowWaitCursor, or the wait

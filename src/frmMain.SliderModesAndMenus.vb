@@ -88,7 +88,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdCurrentSliderPosReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCurrentSliderPosReport.Click
-        Call Show_Slider_Positon()
+        Call Show_Slider_Position()
     End Sub
 
     Private Sub cmdCurrentSliderPosReport_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdCurrentSliderPosReport.MouseDown

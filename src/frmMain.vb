@@ -121,7 +121,7 @@ Partial Public Class frmMain
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button106 As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents FilkeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents KeyboardHIDPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmrSliderKeyDown As System.Windows.Forms.Timer

@@ -114,7 +114,7 @@ Public Class StartupOptionsTests
                        PadReportedLastTime()
                        Dim shown As String = Nothing
                        Dim messages = OpenStartupOptions(main, Sub(dialog)
-                                                                   dialog.cmdRestroreToDefaults.PerformClick()
+                                                                   dialog.cmdRestoreToDefaults.PerformClick()
                                                                    shown = String.Join(" ", dialog.radOpMode1.Checked, dialog.cboSliderSegments.Text,
                                                                                        dialog.numSliderWindowDelay.Value, dialog.cboTermChar.Text)
                                                                    dialog.cmdDone.PerformClick()
